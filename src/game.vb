@@ -164,17 +164,18 @@ Public Class game
 
             If badguys(i).Top > Me.Height Then
                 ' Aliens parked at Left = -100, after a hit or at start, are excluded, so only
-                ' aliens that fell past the player count as missed.
-                If badguys(i).Left > 0 Then badGuysMissed += 1 'If alien is off-screen, then alien is deemed to go off-screen naturally (and not by the player) and numbers of aliens missed increments
+                ' aliens that fell past the player count as missed and raise the level.
+                Dim missed As Boolean = badguys(i).Left > 0
+                If missed Then badGuysMissed += 1 'If alien is off-screen, then alien is deemed to go off-screen naturally (and not by the player) and numbers of aliens missed increments
                 badguys(i).Top = -badguys(i).Height : badguys(i).Left = Rnd() * (Me.Width - badguys(i).Width) 'Move the badguy(s) back into top of screen, but in random X locations
-                If skill < 3 Then
+                If missed And skill < 3 Then
                     skillCounter += 1 'Increase counter to track when the next level is (due to space outs)
                     If skill = 2 And skillCounter >= 2 Then 'Experienced players get level incremented every 2 aliens missed
                         level += 1 : lblLevel.Text = (level + 1) : skillCounter = 0
                     ElseIf skill = 1 And skillCounter >= 3 Then 'Expert players get level incremented every 3 aliens missed
                         level += 1 : lblLevel.Text = (level + 1) : skillCounter = 0
                     End If
-                Else
+                ElseIf missed Then
                     level += 1 : lblLevel.Text = (level + 1) 'If beginner, then every time an alien is missed, then increment level
                 End If
 
@@ -357,7 +358,7 @@ Public Class game
         ' After the final hit lives is -1, so it is shown as 0.
         If lives < 0 Then lives = 0
         ' tmrTimer keeps the default 100 ms interval, so ten ticks make one second.
-        summary.lblLives.Text = lives & "/" & "3" : summary.lblLevel.Text = level & "/" & "100" : summary.lblTime.Text = timeGoneBy / 10 & " secs"
+        summary.lblLives.Text = lives & "/" & "3" : summary.lblLevel.Text = (level + 1) & "/" & "100" : summary.lblTime.Text = timeGoneBy / 10 & " secs"
         'Calculate final score
         Dim finalScore As Short
         ' The divisor grows with difficulty: 1203 for Beginner, 2203 for Experienced, 3203 for

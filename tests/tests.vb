@@ -143,6 +143,8 @@ Module tests
         check(g.lblScore.Text = "10" And bullet.IsDisposed And bulletsArray.Length = 1 And alien.Left = -100 And explosionsArray.Length = 2 And g.tmrShake.Enabled, "a hit: +10, bullet and alien gone, explosion and shake")
         For i As Integer = 1 To 5 : tick(g.tmrExplode) : Next
         check(explosionsArray.Length = 1 And g.Controls.Count = 16, "the explosion plays its five frames and leaves the form")
+        tick(g.tmrBadguysMove)
+        check(alien.Top < 0 And g.lblLevel.Text = "1", "a shot alien comes back at the top without raising the level")
 
         key(Keys.Space) : tick(g.tmrReload) : key(Keys.Space) : tick(g.tmrReload) : key(Keys.Space) : tick(g.tmrReload)
         Dim middle As PictureBox = bulletsArray(2).theImage
@@ -201,7 +203,7 @@ Module tests
             alien.Top = g.Height : tick(g.tmrBadguysMove)
             If g.lblMsg.Visible Then Exit For
         Next
-        check(g.lblMsg.Text = "MISSION" & vbNewLine & "COMPLETE" And F.summary.lblLevel.Text = "99/100" And F.summary.lblAcc.Text = "100%" And F.summary.lblOverAll.Text = "17%",
+        check(g.lblMsg.Text = "MISSION" & vbNewLine & "COMPLETE" And F.summary.lblLevel.Text = "100/100" And F.summary.lblAcc.Text = "100%" And F.summary.lblOverAll.Text = "17%",
               "level 100: MISSION COMPLETE, rated Int((10 + 100 + 3 + 99) / 1203 * 100) = 17%")
         check(runningTimers() = 1 And g.tmrEndTimer.Enabled, "after the end only the message slides")
         finish()

@@ -9,7 +9,7 @@ Module tests
     ReadOnly scores As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "scores.csv")
 
     Function Main() As Integer
-        job1_menu() : job2_graphics() : job3_login() : job4_play() : job5_keys() : job6_end() : job7_newGame()
+        testMenu() : testGraphics() : testLogin() : testPlay() : testKeys() : testEnd() : testNewGame()
         Console.WriteLine(passed & " passed, " & failed & " failed")
         Return If(failed = 0, 0, 1)
     End Function
@@ -76,7 +76,7 @@ Module tests
         click(F.login.btnBegin)
     End Sub
 
-    Sub job1_menu()
+    Sub testMenu()
         Dim menu As Form = Nothing
         Dim script As New Timer With {.Interval = 300}
         AddHandler script.Tick, Sub()
@@ -94,7 +94,7 @@ Module tests
         check(menu IsNot Nothing AndAlso Not menu.Visible, "closing the menu ends the program")
     End Sub
 
-    Sub job2_graphics()
+    Sub testGraphics()
         F.main.Show() : click(F.main.btnGraphics)
         click(F.gfx.cbFullScreen)
         check(Not F.gfx.cbShake.Checked, "full screen unticks shake")
@@ -108,7 +108,7 @@ Module tests
         click(F.gfx.cbFullScreen) : click(F.gfx.cbShake)
     End Sub
 
-    Sub job3_login()
+    Sub testLogin()
         click(F.main.btnPlay)
         Dim name As TextBox = F.login.txtName, age As TextBox = F.login.txtAge
         name.Text = ""
@@ -128,7 +128,7 @@ Module tests
         key(Keys.Escape)
     End Sub
 
-    Sub job4_play()
+    Sub testPlay()
         start("Beginner")
         Dim g As game.game = F.game, alien As PictureBox = g.badguys(0)
         key(Keys.Space)
@@ -168,7 +168,7 @@ Module tests
         key(Keys.Escape)
     End Sub
 
-    Sub job5_keys()
+    Sub testKeys()
         start("Beginner")
         Dim g As game.game = F.game
         key(Keys.P)
@@ -192,7 +192,7 @@ Module tests
         tick(g.tmrEndGame)
     End Sub
 
-    Sub job6_end()
+    Sub testEnd()
         Dim g As game.game = F.game
         IO.File.Delete(scores)
         start("Beginner")
@@ -221,7 +221,7 @@ Module tests
         finish()
     End Sub
 
-    Sub job7_newGame()
+    Sub testNewGame()
         Dim g As game.game = F.game
         click(F.summary.btnDone)
         check(F.main.Visible And Not F.summary.Visible, "Done on the summary brings the menu back")

@@ -64,7 +64,7 @@ Public Class game
         tmrInit.Enabled = True : tmrBG.Enabled = True : tmrTimer.Enabled = True : tmrBadguysMove.Enabled = False : tmrBulletMove.Enabled = True : tmrExplode.Enabled = True : tmrShake.Enabled = False : tmrGetMouse.Enabled = True : tmrFlash.Enabled = False : tmrReload.Enabled = False : tmrEndTimer.Enabled = False : tmrEndGame.Enabled = False
 
         'Initialize labels
-        lblScore.Text = score : lblLevel.Text = (1) : lblPaused.Visible = False : picMute.Visible = False : lblMsg.Visible = False
+        lblScore.Text = score : lblLevel.Text = 1 : lblPaused.Visible = False : picMute.Visible = False : lblMsg.Visible = False
         picLife1.Visible = True : picLife2.Visible = True : picLife3.Visible = True : picFlash.Visible = False
 
         'Set the (hidden) integer variable "skill" according to the skill level the user chose on the login form
@@ -151,7 +151,7 @@ Public Class game
 
         ' picBG is 1.5 times the window height, so Top cycles between -Height/2 and 0. Windowed,
         ' that is -256 to 0 for a 512-high window.
-        If picBG.Top >= 0 Then picBG.Top = (-1) * Me.Height / 2 'If the picBG's top >= 0, then reset the background. Otherwise, paint the background
+        If picBG.Top >= 0 Then picBG.Top = -Me.Height / 2 'If the picBG's top >= 0, then reset the background. Otherwise, paint the background
 
     End Sub
 
@@ -358,7 +358,7 @@ Public Class game
         ' After the final hit lives is -1, so it is shown as 0.
         If lives < 0 Then lives = 0
         ' tmrTimer keeps the default 100 ms interval, so ten ticks make one second.
-        summary.lblLives.Text = lives & "/" & "3" : summary.lblLevel.Text = (level + 1) & "/" & "100" : summary.lblTime.Text = timeGoneBy / 10 & " secs"
+        summary.lblLives.Text = lives & "/3" : summary.lblLevel.Text = (level + 1) & "/100" : summary.lblTime.Text = timeGoneBy / 10 & " secs"
         'Calculate final score
         Dim finalScore As Short
         ' The divisor grows with difficulty: 1203 for Beginner, 2203 for Experienced, 3203 for

@@ -115,7 +115,7 @@ Module tests
         check(Not typed(name, "1"c) And typed(name, "A"c) And Not typed(name, "!"c) And Not typed(name, " "c), "name keys: no leading digit, punctuation or space")
         name.Text = "A"
         check(typed(name, "1"c), "a digit may follow the first letter")
-        check(Not typed(age, "a"c) And typed(age, "5"c) And typed(age, ChrW(8)), "age keys: digits and backspace only")
+        check(Not typed(age, "a"c) And typed(age, "5"c) And typed(age, vbBack), "age keys: digits and backspace only")
         For Each wrong In {({"Al", "30", "Name is too short"}), ({"Alexandrinaaa", "30", "Name is too long"}), ({"Alice", "", "Invalid age"}),
                            ({"Alice", "101", "101 years old"}), ({"Alice", "11", "too violent"})}
             name.Text = wrong(0) : age.Text = wrong(1)
